@@ -126,8 +126,9 @@ Public Class DateCodeSub
                 ' on freshly loaded lines.
                 erstelle_vorspann()
                 ' The clock in the first cue shows the time at that cue's start. Example: start
-                ' 10:00:00 with a 30 s delay gives a first cue at 00:00:30 showing 10:00:30.
-                startzeit = startzeit + verzoegerung                    'Startverzögerung wird vor Speichervorgang einkalkuliert ...
+                ' 10:00:00 with a 30 s delay gives a first cue at 00:00:30 showing 10:00:30; start
+                ' 23:59:58 with a 2 s delay shows 00:00:00.
+                startzeit = (startzeit + verzoegerung) Mod 86400        'Startverzögerung wird vor Speichervorgang einkalkuliert ...
 
                 Dim datei_name As String = ""                           'Speicheradresse
                 'Standardöffnung Speichern: srt-Datei:

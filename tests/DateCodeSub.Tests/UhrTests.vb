@@ -15,13 +15,16 @@ Public Class UhrTests
 
     <Fact>
     Public Sub Uhrzeitdatei_schreibt_laufende_Uhr_mit_Umbruch_nach_Mitternacht()
-        Dim datei = Pfad("uhr.srt")
         Dim ui As New Oberflaeche()
-        ui.Antworte(Oberflaeche.Datei(datei))
-        ui.Laufe(Sub(f) Speichere(f, {"Eins", "", "Zeit "}, {23, 59, 58}, 1, 6, 2))
+        ui.Antworte(Oberflaeche.Datei(Pfad("uhr.srt"))).Antworte(Oberflaeche.Datei(Pfad("verzoegert.srt")))
+        ui.Laufe(Sub(f)
+                     Speichere(f, {"Eins", "", "Zeit "}, {23, 59, 58}, 1, 6, 2)
+                     Speichere(f, {"Eins", "", "Zeit "}, {23, 59, 58}, 2, 3, 1)
+                 End Sub)
         Assert.Equal("1" & vbLf & "00:00:01,001 --> 00:00:03,000" & vbLf & "Eins" & vbLf & "Zeit 23:59:59" & vbLf & vbLf &
                      "2" & vbLf & "00:00:03,001 --> 00:00:05,000" & vbLf & "Eins" & vbLf & "Zeit 00:00:01" & vbLf & vbLf &
-                     "3" & vbLf & "00:00:05,001 --> 00:00:07,000" & vbLf & "Eins" & vbLf & "Zeit 00:00:03" & vbLf & vbLf, Lies(datei))
+                     "3" & vbLf & "00:00:05,001 --> 00:00:07,000" & vbLf & "Eins" & vbLf & "Zeit 00:00:03" & vbLf & vbLf, Lies(Pfad("uhr.srt")))
+        Assert.Equal("1" & vbLf & "00:00:02,001 --> 00:00:03,000" & vbLf & "Eins" & vbLf & "Zeit 00:00:00" & vbLf & vbLf, Lies(Pfad("verzoegert.srt")))
     End Sub
 
     <Fact>
