@@ -55,6 +55,27 @@ Public Class M2tTests
     End Sub
 
     <Fact>
+    Public Sub Importmodi_setzen_Datum_Uhrzeit_und_Kameradaten_in_die_Zeilen()
+        SchreibeM2t("clip.m2t", #12/31/2026 11:59:59 PM#, 1, 0)
+        Dim erwartet As New Dictionary(Of String, String) From {
+            {"RB_Only_Date", "Z2" & vbLf & "31.12.2026"}, {"RB_Only_Clock", "Z2" & vbLf & "<b>23:59:59</b>"},
+            {"RB_DateClockOne", "Z2" & vbLf & "31.12.2026 - 23:59:59"}, {"RB_DateClockTwo", "31.12.2026" & vbLf & "23:59:59"},
+            {"RB_CameraOnly", "Z2" & vbLf & "F 2,8|1/50|+ 6 dB|Steady off|Exp.manual|WBauto"}}
+        Dim ui As New Oberflaeche()
+        ui.Laufe(Sub(f)
+                     Oberflaeche.Element(Of TextBox)(f, "TB_Zeile2").Text = "Z2"
+                     For Each modus In erwartet
+                         Oberflaeche.Element(Of CheckBox)(f, "CB_NoTags").Checked = modus.Key <> "RB_Only_Clock"
+                         Oberflaeche.Element(Of CheckBox)(f, "CB_Fett_Z3").Checked = True
+                         ui.Antworte(Oberflaeche.Datei(Pfad("clip.m2t"))).Antworte(Oberflaeche.Ergebnis(DialogResult.OK))
+                         Importiere(f, modus.Key)
+                         Assert.Equal("1" & vbLf & "00:00:00,001 --> 00:00:01,000" & vbLf & modus.Value & vbLf & vbLf, Lies(Pfad("clip.srt")))
+                         File.Delete(Pfad("clip.srt"))
+                     Next
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Abbrechen_oder_Schliessen_des_Fortschrittsfensters_beendet_den_Import()
         SchreibeM2t("lang.m2t", #6/1/2026 12:00:00 PM#, 400, 50)
         SchreibeM2t("zwei.m2t", #6/1/2026 12:00:00 PM#, 3, 0)
