@@ -10,7 +10,6 @@ Public Class Fortschritt
         'Schließen während des Imports entspricht "Abbrechen"
         If Global.DateCodeSub.DateCodeSub.durchgelaufen = False Then
             Global.DateCodeSub.DateCodeSub.break = True
-            e.Cancel = True                                         'schreibe_srt schließt das Fenster selbst
         End If
     End Sub
 End Class
