@@ -51,11 +51,12 @@ Friend Class Oberflaeche
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(Alle(k)))
     End Function
 
-    ''' <summary>Reads or calls a private member of the form.</summary>
+    ''' <summary>Reads a private field of the form.</summary>
     Public Shared Function Feld(f As Object, name As String) As Object
         Return f.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
     End Function
 
+    ''' <summary>Calls a private method of the form.</summary>
     Public Shared Sub Rufe(f As Object, name As String, ParamArray args As Object())
         f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, args)
     End Sub
