@@ -777,9 +777,10 @@ Public Class DateCodeSub
                 Dim data As New FileStream(m2t_file, FileMode.Open, FileAccess.Read)   'Erzeugt Klasse zum Auslesen + Dateiüberschrift[In, Out, Read]
                 Dim Fortschritt As New Fortschritt
 
-                ' Maximum is the number of whole 188-byte packets. Example: 1,880,000 bytes give
-                ' 10,000.
-                Fortschritt.Fortschrittsbalken.Maximum = Int(m2t_info.Length / 188)     'Dateilänge (byte) / 188  --Maximumeinstellung
+                ' Maximum is the number of 188-byte packets, a cut last one included, since the scan
+                ' steps a whole packet past it. Example: 1,880,000 bytes give 10,000, 1,880,100 give
+                ' 10,001.
+                Fortschritt.Fortschrittsbalken.Maximum = Math.Ceiling(m2t_info.Length / 188)     'Dateilänge (byte) / 188  --Maximumeinstellung
                 Fortschritt.Fortschrittsbalken.Value = 0
                 Fortschritt.LB_Fortschritt_Datei.Text = System.IO.Path.GetFileName(Datei)
 

@@ -38,6 +38,12 @@ Public Class M2tTests
     <Fact>
     Public Sub Import_schreibt_Datum_Uhrzeit_und_Kameradaten_und_zaehlt_Datei_ohne_Infopaket()
         SchreibeM2t("clip.m2t", #12/31/2026 11:59:58 PM#, 3, 2)
+        ' The recording is cut in its last packet, which begins with a sync byte.
+        Dim teil(99) As Byte
+        teil(0) = 71
+        Using datei As New FileStream(Pfad("clip.m2t"), FileMode.Append)
+            datei.Write(teil, 0, teil.Length)
+        End Using
         File.WriteAllBytes(Pfad("leer.m2t"), New Byte(188 * 5 - 1) {})
         Dim ui As New Oberflaeche()
         ui.Antworte(Oberflaeche.Datei(Pfad("clip.m2t"), Pfad("leer.m2t"))).Antworte(Oberflaeche.Ergebnis(DialogResult.OK))
