@@ -631,10 +631,14 @@ Public Class DateCodeSub
         '-----------------------------------------------------------------------------------------------------------------------------------------------
         lfd_sub_nr = 1                                                      'erster Untertitel
         ' Everything from opening the writer onward is inside Try, so a failure on one file is
-        ' counted in fehler and the batch goes on with the next file.
+        ' counted in fehler and the batch goes on with the next file. Finally closes the writer,
+        ' the m2t file and the progress window after such a failure too.
+        Dim fs As StreamWriter = Nothing
+        Dim data As FileStream = Nothing
+        Dim Fortschritt As Fortschritt = Nothing
         Try
             '---------------- Schreiben der Datei
-            Dim fs As StreamWriter = New StreamWriter(Datei, False, Encoding.Default)       '(Datei, True = an vorhandene Datei anhängen)
+            fs = New StreamWriter(Datei, False, Encoding.Default)       '(Datei, True = an vorhandene Datei anhängen)
 
             '-  "Datei mit gesonderter Laufzeit": (ohne m2t-Import)
             '-----------------------------------------------------------------------------------------------------------------------------------------------
@@ -774,8 +778,8 @@ Public Class DateCodeSub
                 anzahl_150 = -1
 
                 Dim m2t_info As New FileInfo(m2t_file)             'Instanz zur Erkennung der Dateigröße
-                Dim data As New FileStream(m2t_file, FileMode.Open, FileAccess.Read)   'Erzeugt Klasse zum Auslesen + Dateiüberschrift[In, Out, Read]
-                Dim Fortschritt As New Fortschritt
+                data = New FileStream(m2t_file, FileMode.Open, FileAccess.Read)   'Erzeugt Klasse zum Auslesen + Dateiüberschrift[In, Out, Read]
+                Fortschritt = New Fortschritt
 
                 ' Maximum is the number of 188-byte packets, a cut last one included, since the scan
                 ' steps a whole packet past it. Example: 1,880,000 bytes give 10,000, 1,880,100 give
@@ -1011,6 +1015,11 @@ Public Class DateCodeSub
         Catch exp As Exception
             MessageBox.Show("Es ist ein Fehler aufgetreten:" & vbNewLine & exp.Message, "Sonstiger Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
             fehler = fehler + 1
+        Finally
+            If fs IsNot Nothing Then fs.Close()
+            If data IsNot Nothing Then data.Close()
+            ' Dispose, not Close: Close during a scan counts as Abbrechen and would end the batch.
+            If Fortschritt IsNot Nothing Then Fortschritt.Dispose()
         End Try
     End Sub
     Private Sub CB_m2t_Import_on_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_m2t_Import_on.CheckedChanged
