@@ -190,7 +190,7 @@ Public Class DateCodeSub
         uhr = h.ToString("00") & ":" & min.ToString("00") & ":" & s.ToString("00")
         Return uhr
     End Function
-    Private Sub CB_Clock_On_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_Clock_On.CheckedChanged
+    Private Sub CB_Clock_On_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_Clock_On.CheckedChanged
         '-----------------------------------------------------------------------------------------------
         'zeit_an_Enabled
         '-----------------------------------------------------------------------------------------------
@@ -214,7 +214,7 @@ Public Class DateCodeSub
     End Sub
     ''' <summary>
     ''' Application.Exit raises FormClosing, so this button also goes through the confirmation in
-    ''' DateCodeSub_FormClosed.
+    ''' DateCodeSub_FormClosing.
     ''' </summary>
     Private Sub BTN_Beenden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Beenden.Click
         '-----------------------------------------------------------------------------------------------
@@ -226,7 +226,7 @@ Public Class DateCodeSub
     ''' Handles FormClosing. Button2 (No) is the default, so Enter does not close the program;
     ''' e.Cancel keeps the form open.
     ''' </summary>
-    Private Sub DateCodeSub_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub DateCodeSub_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         '------------------------------------------------------------------------------------------------------------------
         'Abfrage, ob wirklich beendet werden soll ...
         'Nein-Taste per default aktiv ...
