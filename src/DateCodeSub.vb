@@ -717,30 +717,30 @@ Public Class DateCodeSub
 
             Else
                 'm2t-Importdateien:
-                Dim mo As SortedList                                'Collektion der Modi (frame-rate)
+                Dim blende As SortedList                            'Collektion der Blendenwerte
                 Dim expo As SortedList                              'Collektion der Belichtungsmodi
                 Dim whiteb As SortedList                            'collektion der weißabgleich-modi
                 ' Each list maps a raw byte value at a fixed packet offset to the text appended to
                 ' kameradaten. The keys must stay Integer, because data.ReadByte returns Integer
                 ' and SortedList compares keys by type.
-                mo = New SortedList
+                blende = New SortedList
                 expo = New SortedList
                 whiteb = New SortedList
 
                 'möglich => 3 fundstellen!
-                'Frame_rate
-                mo.Add(254, "F 18")
-                mo.Add(220, "F 11")
-                mo.Add(216, "F 8")
-                mo.Add(214, "F 6,8")
-                mo.Add(212, "F 5,6")
-                mo.Add(210, "F 4,8")
-                mo.Add(208, "F 4,0")
-                mo.Add(206, "F 3,4")
-                mo.Add(204, "F 2,8")
-                mo.Add(202, "F 2,4")
-                mo.Add(200, "F 2,0")
-                mo.Add(199, "F 1,8")
+                'Blende
+                blende.Add(254, "F 18")
+                blende.Add(220, "F 11")
+                blende.Add(216, "F 8")
+                blende.Add(214, "F 6,8")
+                blende.Add(212, "F 5,6")
+                blende.Add(210, "F 4,8")
+                blende.Add(208, "F 4,0")
+                blende.Add(206, "F 3,4")
+                blende.Add(204, "F 2,8")
+                blende.Add(202, "F 2,4")
+                blende.Add(200, "F 2,0")
+                blende.Add(199, "F 1,8")
 
                 'Shutter_speed
                 expo.Add(159, "|1/3")
@@ -770,12 +770,12 @@ Public Class DateCodeSub
                 whiteb.Add(97, "|WBin")
                 whiteb.Add(95, "|WBdirect")
                 '-----------------------------------------------------------------------------------------
-                Dim speicher1 As Long                               'Auslesezeiger in Byte
+                Dim lesezeiger As Long                              'Auslesezeiger in Byte
 
-                Dim anzahl As Integer                               'Trefferanzahl
-                Dim anzahl_150 As Integer
-                speicher1 = 0                                       'Auslesezeiger wird auf Byte Null gesetzt
-                anzahl_150 = -1
+                Dim tc_gesamt As Integer                            'Timecode in s
+                Dim tc_start As Integer
+                lesezeiger = 0                                      'Auslesezeiger wird auf Byte Null gesetzt
+                tc_start = -1
 
                 Dim m2t_info As New FileInfo(m2t_file)             'Instanz zur Erkennung der Dateigröße
                 data = New FileStream(m2t_file, FileMode.Open, FileAccess.Read)   'Erzeugt Klasse zum Auslesen + Dateiüberschrift[In, Out, Read]
@@ -795,25 +795,25 @@ Public Class DateCodeSub
                 durchgelaufen = False
                 ' One pass of the outer loop covers the scan up to the next info packet, so
                 ' progress and DoEvents run once per info packet and once at the end of the file.
-                While speicher1 < m2t_info.Length - 1 And break = False
+                While lesezeiger < m2t_info.Length - 1 And break = False
                     ' PID is reset so that the inner loop, which stops on PID 2065, runs again for
                     ' the next packet.
                     PID = 0
-                    While PID <> 2065 And speicher1 < m2t_info.Length And break = False
-                        ' The seek is needed on every pass. speicher1 moves by 1 or 188 bytes,
+                    While PID <> 2065 And lesezeiger < m2t_info.Length And break = False
+                        ' The seek is needed on every pass. lesezeiger moves by 1 or 188 bytes,
                         ' while the stream moves by however many bytes were read, so the two only
                         ' agree after this seek.
-                        data.Seek(speicher1, SeekOrigin.Begin)                              'setzt Beginn am Anfang der Datei
+                        data.Seek(lesezeiger, SeekOrigin.Begin)                             'setzt Beginn am Anfang der Datei
                         ' 71 is the transport-stream sync byte 0x47; a packet is only parsed where
                         ' one is found.
                         b = data.ReadByte                                                   'liest das erste Byte nach der Dateibeginn-Seek-Anweisung aus
                         '-------------------- PIDs auslesen -----------------------------------------
                         'sucht nach dem Info-Paket, um zeit-code startsekunde auszulesen:
                         If b = 71 Then                                                      'nur wenn sync-byte gefunden wurde "Dezimalwert 71"
-                            ' speicher1 already points at the next 188-byte packet, but the stream
+                            ' lesezeiger already points at the next 188-byte packet, but the stream
                             ' is still just past the sync byte, so the two reads below come from
                             ' offsets 1 and 2 of the current packet.
-                            speicher1 = speicher1 + 188                                     'weiter 188 Byte
+                            lesezeiger = lesezeiger + 188                                   'weiter 188 Byte
                             PID_high = data.ReadByte                                        'eine Byte weiter liest den High-Teil der PID aus!
                             PID_low = data.ReadByte                                         'jetzt Low-Teil der PID aus!
                             ' A transport-stream PID is 13 bits: the low five bits of header byte
@@ -850,12 +850,12 @@ Public Class DateCodeSub
                                 ' Mask 48 keeps only tens digits 0 to 3 for hours and frames,
                                 ' while mask 112 keeps 0 to 7 for minutes and seconds.
                                 tc_h = (tc_h And 48) / 1.6 + (tc_h And 15)                  'gibt stunden
-                                ' The frame byte is left out, so anzahl counts whole seconds only.
-                                anzahl = tc_h * 3600 + tc_min * 60 + tc_sec                 'berechnet Gesamt-Startzeit der Daten in m2t! (in Sekunden)
+                                ' The frame byte is left out, so tc_gesamt counts whole seconds only.
+                                tc_gesamt = tc_h * 3600 + tc_min * 60 + tc_sec              'berechnet Gesamt-Startzeit der Daten in m2t! (in Sekunden)
                                 ' The first info packet's timecode becomes the zero point, and
                                 ' later packets are measured against it. The -1 marker is reset on
                                 ' every call, so each file has its own zero point.
-                                If anzahl_150 = -1 Then anzahl_150 = anzahl                 ' nur beim ersten Treffer wird der startwert quasi "abgehakt"
+                                If tc_start = -1 Then tc_start = tc_gesamt                  ' nur beim ersten Treffer wird der startwert quasi "abgehakt"
 
                                 'recording-date: ----------------------------------------------------------------------------------------------------------------
                                 data.Seek(1, SeekOrigin.Current)                            'Marker um 1 weiteres Byte verschieben <<<------- !! Wichtig !!!
@@ -893,7 +893,7 @@ Public Class DateCodeSub
                                 ' Aperture comes from byte 140 (116 + 24). The SortedList indexer
                                 ' returns Nothing for an unknown key, so an unlisted byte value
                                 ' adds no text instead of throwing.
-                                kameradaten = mo(data.ReadByte)                                      'liest Wert aus und gibt Wert aus Modikollektion aus (frame rate)
+                                kameradaten = blende(data.ReadByte)                                  'liest Wert aus und gibt Wert aus Modikollektion aus (Blende)
                                 ' From byte 141 a seek of 11 reaches byte 152, the shutter byte.
                                 data.Seek(11, SeekOrigin.Current)
                                 kameradaten = kameradaten & expo(data.ReadByte)                      'liest Wert aus und gibt Wert aus Modikollektion aus (shutterspeed)
@@ -942,7 +942,7 @@ Public Class DateCodeSub
 
                                 'test ob dateistart erreicht ist: -----------------------------------------------------------------------
                                 '----------------Erstellt den Vorspann (vorspann)---------------------------------------------------------
-                                If anzahl - anzahl_150 >= verzoegerung Then
+                                If tc_gesamt - tc_start >= verzoegerung Then
                                     'Erstellen der Vorspann-Variable
                                     zeile_1 = TB_Zeile1.Text                                            'Lese Textbox, ob irgendwas verändert wurde ...  
                                     ' zeile_1 was just reloaded from the text box because
@@ -978,11 +978,11 @@ Public Class DateCodeSub
                         Else
                             ' Without a sync byte the scan moves on by a single byte, so it finds
                             ' packet boundaries even when the file does not start on one.
-                            speicher1 = speicher1 + 1
+                            lesezeiger = lesezeiger + 1
                         End If                                                                      'End If Anfang: (b= 71) = sync-Byte
 
                     End While
-                    Fortschritt.Fortschrittsbalken.Value = Int(speicher1 / 188) 'Fortschritt aktualisieren
+                    Fortschritt.Fortschrittsbalken.Value = Int(lesezeiger / 188) 'Fortschritt aktualisieren
                     ' DoEvents processes pending window messages, which keeps the forms painted
                     ' and lets a handler that sets the Public break flag take effect between
                     ' packets.
