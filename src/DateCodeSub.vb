@@ -92,7 +92,7 @@ Public Class DateCodeSub
                 ' break still ends the batch before the next file is written.
                 While dateien.MoveNext() And break = False
                     zaehler = 0
-                    file = CStr(dateien.Current)
+                    file = dateien.Current
                     ' Left(..., Len - 4) drops the four characters of ".m2t". Example: "clip.m2t"
                     ' becomes "clip.srt" in the same folder.
                     datei_srt = Strings.Left(file, Len(file) - 4) & ".srt"      'srt-Datei-Namen erstellen
